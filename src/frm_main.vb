@@ -149,7 +149,7 @@ Public Class frm_main
     Private Sub btn_connect_Click(sender As Object, e As EventArgs) Handles btn_connect.Click
 
         If btn_connect.Text = "Connect" Then
-            If cb_port.Text <> "" Then
+            If COMPORT <> "" Then
 
                 ' PortName cannot be changed on an open SerialPort, so the port is closed first;
                 ' Close on a port that is not open does nothing.
