@@ -40,7 +40,8 @@ Public Class frm_main
     End Sub
 
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
-
+        lbl_runtime.Text = DateTime.Now.ToString("hh:mm:ss")
+        lbl_rundate.Text = DateTime.Now.ToString("dd/MMMM/yyyy")
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
@@ -445,7 +446,7 @@ Public Class frm_main
     End Sub
 
     Private Sub SerialPort_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort.DataReceived
-
+        receivedData = ReceiveSerialData()
     End Sub
 
 
@@ -482,6 +483,7 @@ Public Class frm_main
         Dim delimiter As String
 
         delimiter = ","
+        Return Split(receivedData, delimiter)
     End Function
 
 End Class

@@ -61,6 +61,18 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub ClockShowsTimeAndDate()
+        Dim form = ShowMain()
+        Dim deadline = DateTime.Now.AddSeconds(5)
+        Do While form.lbl_runtime.Text = "hh:mm:ss" AndAlso DateTime.Now < deadline
+            Application.DoEvents()
+        Loop
+        Assert.Contains(form.lbl_runtime.Text, {DateTime.Now.ToString("hh:mm:ss"), DateTime.Now.AddSeconds(-1).ToString("hh:mm:ss")})
+        Assert.Equal(DateTime.Now.ToString("dd/MMMM/yyyy"), form.lbl_rundate.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ExitClosesTheWindow()
         Dim form = ShowMain()
         form.ExitToolStripMenuItem.PerformClick()

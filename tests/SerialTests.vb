@@ -150,4 +150,17 @@ Public Class SerialTests
         Assert.False(form.SerialPort.IsOpen)
     End Sub
 
+    <Fact>
+    Public Sub RepliesAreParsed()
+        Connect()
+        board.Write("1,0,1")
+        Dim deadline = DateTime.Now.AddSeconds(5)
+        Do While form.SerialPort.BytesToRead < 5 AndAlso DateTime.Now < deadline
+            Threading.Thread.Sleep(50)
+        Loop
+        ' Mono's SerialPort never raises DataReceived, so the test calls its handler.
+        GetType(frm_main).GetMethod("SerialPort_DataReceived", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form.SerialPort, Nothing})
+        Assert.Equal({"1", "0", "1"}, form.parseData())
+    End Sub
+
 End Class
