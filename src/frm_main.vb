@@ -26,8 +26,10 @@ Public Class frm_main
             cb_port.Items.Add(port)
         Next
 
-        ' Channel buttons stay disabled until a port is open, so their handlers can assume
-        ' SerialPort is open.
+        ' Channel buttons and the All ON/OFF menu items stay disabled until a port is open, so
+        ' their handlers can assume SerialPort is open.
+        AllONToolStripMenuItem.Enabled = False
+        AllOFFToolStripMenuItem.Enabled = False
         btn_CH1.Enabled = False
         btn_CH2.Enabled = False
         btn_CH3.Enabled = False
@@ -50,10 +52,9 @@ Public Class frm_main
 
     ''' <summary>
     ''' Each command is "&lt;channel,level&gt;" followed by SerialPort.NewLine, with channel 1 to 8
-    ''' and level 0 or 1. ON is level 0 in Active LOW mode and level 1 in Active HIGH mode. The
-    ''' status labels are not updated here, so a later channel click toggles from whatever its label
-    ''' shows. These writes need an open port; SerialPort.WriteLine throws InvalidOperationException
-    ''' on a closed one.
+    ''' and level 0 or 1. ON is level 0 in Active LOW mode and level 1 in Active HIGH mode. Every
+    ''' status label then shows ON, so a later channel click switches that channel OFF. These writes
+    ''' need an open port, so the menu item is enabled only while one is.
     ''' </summary>
     Private Sub AllONToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllONToolStripMenuItem.Click
 
@@ -77,12 +78,16 @@ Public Class frm_main
             SerialPort.WriteLine("<7,1>")
             SerialPort.WriteLine("<8,1>")
         End If
+        For Each lbl_status As Label In {lbl_status1, lbl_status2, lbl_status3, lbl_status4, lbl_status5, lbl_status6, lbl_status7, lbl_status8}
+            lbl_status.Text = "ON"
+            lbl_status.BackColor = Color.LightGreen
+        Next
 
     End Sub
 
     ''' <summary>
     ''' Same commands with the levels swapped: OFF is level 1 in Active LOW mode and level 0 in
-    ''' Active HIGH mode.
+    ''' Active HIGH mode. Every status label then shows OFF.
     ''' </summary>
     Private Sub AllOFFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllOFFToolStripMenuItem.Click
 
@@ -106,6 +111,10 @@ Public Class frm_main
             SerialPort.WriteLine("<7,0>")
             SerialPort.WriteLine("<8,0>")
         End If
+        For Each lbl_status As Label In {lbl_status1, lbl_status2, lbl_status3, lbl_status4, lbl_status5, lbl_status6, lbl_status7, lbl_status8}
+            lbl_status.Text = "OFF"
+            lbl_status.BackColor = Color.Red
+        Next
     End Sub
 
     Private Sub cb_port_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_port.SelectedIndexChanged
@@ -172,13 +181,20 @@ Public Class frm_main
                 ' Ten seconds, given in milliseconds; it applies to blocking reads.
                 SerialPort.ReadTimeout = 10000
 
-                ' Open throws if the port is missing or in use. The caption and channel buttons
-                ' below change only after it succeeds, so a failed open leaves the form in its
-                ' disconnected state.
-                SerialPort.Open()
+                ' Open throws if the port is missing or in use. Its message is shown, and the
+                ' caption and channel buttons below change only after it succeeds, so a failed
+                ' open leaves the form in its disconnected state.
+                Try
+                    SerialPort.Open()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Warning!")
+                    Exit Sub
+                End Try
 
                 btn_connect.Text = "Disconnect"
 
+                AllONToolStripMenuItem.Enabled = True
+                AllOFFToolStripMenuItem.Enabled = True
                 btn_CH1.Enabled = True
                 btn_CH2.Enabled = True
                 btn_CH3.Enabled = True
@@ -198,6 +214,8 @@ Public Class frm_main
             btn_connect.Text = "Connect"
 
 
+            AllONToolStripMenuItem.Enabled = False
+            AllOFFToolStripMenuItem.Enabled = False
             btn_CH1.Enabled = False
             btn_CH2.Enabled = False
             btn_CH3.Enabled = False

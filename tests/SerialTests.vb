@@ -70,6 +70,10 @@ Public Class SerialTests
         Assert.Equal("Warning!", Warning(form.btn_connect))
         Assert.Equal("Connect", form.btn_connect.Text)
         Assert.False(form.SerialPort.IsOpen)
+        ' A listed port that has since been unplugged.
+        form.cb_port.SelectedIndex = form.cb_port.Items.Add("/dev/ttyACM8")
+        Assert.Equal("Warning!", Warning(form.btn_connect))
+        Assert.Equal("Connect", form.btn_connect.Text)
 
         Connect()
         Assert.Equal("Disconnect", form.btn_connect.Text)
@@ -122,9 +126,16 @@ Public Class SerialTests
     Public Sub AllOnAllOff()
         Dim low = "<1,0> <2,0> <3,0> <4,0> <5,0> <6,0> <7,0> <8,0>"
         Dim high = low.Replace(",0>", ",1>")
+        ' No port is open yet.
+        form.AllONToolStripMenuItem.PerformClick()
+        form.AllOFFToolStripMenuItem.PerformClick()
         Connect()
         form.AllONToolStripMenuItem.PerformClick()
         Assert.Equal(low, Received(8))
+        Assert.Equal("ON", form.lbl_status8.Text)
+        Assert.Equal(Color.LightGreen, form.lbl_status8.BackColor)
+        form.btn_CH1.PerformClick()
+        Assert.Equal("<1,1>", Received(1))
         form.AllOFFToolStripMenuItem.PerformClick()
         Assert.Equal(high, Received(8))
         form.btn_swMode.PerformClick()
@@ -134,6 +145,10 @@ Public Class SerialTests
         Assert.Equal(low, Received(8))
         Assert.Equal("OFF", form.lbl_status1.Text)
         Assert.Equal("OFF", form.lbl_status8.Text)
+        Assert.Equal(Color.Red, form.lbl_status8.BackColor)
+        ' The port is closed again.
+        form.btn_connect.PerformClick()
+        form.AllONToolStripMenuItem.PerformClick()
     End Sub
 
     <Fact>
