@@ -17,7 +17,7 @@ Public Class frm_main
     ''' <summary>
     ''' Baud rate used when opening the port; the board has to listen at the same rate.
     ''' </summary>
-    Dim BUAD = 9600
+    Dim BAUD = 9600
     Private Sub frm_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer.Start()
 
@@ -168,7 +168,7 @@ Public Class frm_main
                 ' Taken from COMPORT, not cb_port.Text, so text typed into the box without picking
                 ' a list item is not used here.
                 SerialPort.PortName = COMPORT
-                SerialPort.BaudRate = BUAD
+                SerialPort.BaudRate = BAUD
                 ' 8 data bits, no parity, one stop bit and no handshake; the board must use the
                 ' same framing.
                 SerialPort.DataBits = 8
