@@ -498,10 +498,7 @@ Public Class frm_main
 
     Public Function parseData()
 
-        Dim delimiter As String
-
-        delimiter = ","
-        Return Split(receivedData, delimiter)
+        Return Split(receivedData, ",")
     End Function
 
 End Class
